@@ -5,7 +5,7 @@ Module Module1
     Public RETCOD As Integer
     Public XIVE, XIDE, XIDEV, XVXX, XNSERIE, XNSERIE0, XTIPO, XVERSAO, XEMAIL, XCGC, XCLIENTE, XUF, XUNAME, XCNAME, XSERIAL, XCHAVE As String
     Public VVXX, VNSERIE, VNSERIE0, VTIPO, VVERSAO, VEMAIL, VCGC, VCLIENTE, VUF, VUNAME, VCNAME, VSERIAL, VCHAVE As String
-    Public LINHA As String 'String com o conúdo do arquivo alterado
+    Public LINHA As String 'String com o conteúdo do arquivo alterado
     Public JSURL As String 'String com a Url do webservice
     Public JSON As String 'String com o Json recebido do webservice
     Public ARQINS As String 'Local no E-Disco onde será instalado o aplicativo - retira do registro do windows
@@ -14,13 +14,13 @@ Module Module1
     Public ARQTXT As String 'Nome do Arquivo antes da conversao
     Public ARQDAT As String 'Nome do Arquivo de destino apos a conversao HDK4
     Public ARQDTH As String 'Nome do Arquivo de destino apos a conversao HDK4 com acompanhamento da data/hora
-    Public ARQFTP As String 'Nome do Arquivo de destino apos a conversao HDK4 com acompanhamento da data/hora para exportarr ao ftp do cliente
+    Public ARQFTP As String 'Nome do Arquivo de destino apos a conversao HDK4 com acompanhamento da data/hora para exportar ao ftp do cliente
     Public ARQIPG As String 'Nome do Arquivo IPG
     Public ARQ000 As String 'Nome do arquivo 000.TXT (MANUAL)
     Public XNTIPO, VNTIPO As String 'Guarda os 3 proximos digitos no Key
     Public SKEY As String 'Endereco da base de dados no Windows
     Public RKEY As RegistryKey
-    'Essa Funçã removes todos os caracteres exceto os numericos - uso SOMENTENUMEROS(string)
+    'Essa Função remove todos os caracteres exceto os numericos - uso SOMENTENUMEROS(string)
     Function SomenteNumeros(ByVal Numero As String) As String
         Dim X As Integer
         Dim Y As Integer
